@@ -153,6 +153,10 @@ Public Class Form1
                 ' Each double quote in the table name is doubled so the name stays one quoted
                 ' identifier; a table named a"b is queried as "a""b".
                 tTable = Sql3GetDataTable(FileName, "Select * from """ & TableName.Replace("""", """""") & """")
+                ' Unbinding and clearing the columns first makes the grid build the new table's
+                ' own columns; rebinding alone keeps the previous table's columns.
+                GridOne.DataSource = Nothing
+                GridOne.Columns.Clear()
                 BindSourceOne.DataSource = tTable
                 GridOne.DataSource = BindSourceOne
                 GridOne.AutoResizeColumns()
