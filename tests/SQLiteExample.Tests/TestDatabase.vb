@@ -1,7 +1,8 @@
 Imports System.Data.SQLite
+Imports System.Reflection
 
 ''' <summary>
-''' Makes a new SQLite file in the temp folder for one test.
+''' Makes a new SQLite file in the temp folder for one test, and opens it in Form1.
 ''' </summary>
 Module TestDatabase
     Function MakeDatabase(ParamArray Statements() As String) As String
@@ -15,5 +16,27 @@ Module TestDatabase
             Next
         End Using
         Return FileName
+    End Function
+
+    ''' <summary>
+    ''' Calls one of Form1's private members, as its own handlers do.
+    ''' </summary>
+    Function CallPrivate(Form As SQLiteExample.Form1, Name As String, ParamArray Arguments() As Object) As Object
+        Return GetType(SQLiteExample.Form1).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Arguments)
+    End Function
+
+    ''' <summary>
+    ''' Shows a new Form1 and opens DB as CmdFile_Click does once the dialog returns its name.
+    ''' </summary>
+    Function OpenForm(DB As String) As SQLiteExample.Form1
+        Dim Form As New SQLiteExample.Form1
+        Form.Show()
+        GetType(SQLiteExample.Form1).GetField("Sql3FileName", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, DB)
+        CallPrivate(Form, "GetTableList", DB)
+        Return Form
+    End Function
+
+    Function GridColumnNames(Form As SQLiteExample.Form1) As String()
+        Return Form.GridOne.Columns.Cast(Of DataGridViewColumn).Select(Function(Column) Column.HeaderText).ToArray()
     End Function
 End Module
