@@ -159,6 +159,16 @@ Public Class Form1
                 GridOne.Columns.Clear()
                 BindSourceOne.DataSource = tTable
                 GridOne.DataSource = BindSourceOne
+                ' The grid makes no column for a Byte() column; an image column shows its picture.
+                For Each Column As DataColumn In tTable.Columns
+                    If Column.DataType Is GetType(Byte()) AndAlso Not GridOne.Columns.Contains(Column.ColumnName) Then
+                        Dim ImageColumn As New DataGridViewImageColumn
+                        ImageColumn.Name = Column.ColumnName
+                        ImageColumn.HeaderText = Column.ColumnName
+                        ImageColumn.DataPropertyName = Column.ColumnName
+                        GridOne.Columns.Insert(Column.Ordinal, ImageColumn)
+                    End If
+                Next
                 GridOne.AutoResizeColumns()
                 RecordCount.Text = "Record Count: " & tTable.Rows.Count.ToString
                 RecordCount.Visible = True
@@ -197,6 +207,7 @@ Public Class Form1
                 If FormatType = "Bitmap" Then
                     PictureBox1.Image = cell.FormattedValue
                     PictureBox1.Visible = True
+                    PictureBox1.BringToFront()
                 End If
                 CellProprties.Text = FindConent
                 CellProprties.Enabled = True
@@ -208,6 +219,15 @@ Public Class Form1
                 CellProprties.Select(0, 27)
             End If
         End With
+    End Sub
+
+    Private Sub GridOne_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles GridOne.CellFormatting
+        ' Mono cannot format an empty (DBNull) picture cell; it shows the image column's
+        ' new-row picture instead, as .NET shows its placeholder for a missing picture.
+        If IsDBNull(e.Value) AndAlso TypeOf GridOne.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+            e.Value = GridOne.Columns(e.ColumnIndex).CellTemplate.DefaultNewRowValue
+            e.FormattingApplied = True
+        End If
     End Sub
 
     Private Function BytesToImage(ByVal ImageBytes() As Byte) As Image
