@@ -1,6 +1,9 @@
 Imports System.Data.SQLite
 Imports System.Reflection
 
+' The forms are shown on one screen, and a test reads the screen; they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Makes a new SQLite file in the temp folder for one test, and opens it in Form1.
 ''' </summary>
