@@ -48,7 +48,8 @@ Public Class CellTests
 
     <Fact>
     Public Sub ResizeSplitsTheGridBetweenPropertiesAndPicture()
-        Using Form As SQLiteExample.Form1 = OpenForm(MakePicturesDatabase())
+        Using Form As New SQLiteExample.Form1
+            Form.Show()
             Form.GridOne.Left = 3
             Form.Width = 704
             Assert.Equal(680, Form.GridOne.Width)
