@@ -23,12 +23,16 @@ Public Class Form1
                     Dim Adapter As New SQLiteDataAdapter(Sql, DB)
                     Dim Build As New SQLiteCommandBuilder
                     Build = New SQLiteCommandBuilder(Adapter)
-                    ' The invariant culture keeps sorting and comparing in the table the same on
-                    ' every machine.
-                    Sql3GetDataTable.Locale = System.Globalization.CultureInfo.InvariantCulture
-                    Adapter.Fill(Sql3GetDataTable)
-                    Build.Dispose()
-                    Adapter.Dispose()
+                    ' Finally disposes the adapter and the builder also when Fill throws.
+                    Try
+                        ' The invariant culture keeps sorting and comparing in the table the same on
+                        ' every machine.
+                        Sql3GetDataTable.Locale = System.Globalization.CultureInfo.InvariantCulture
+                        Adapter.Fill(Sql3GetDataTable)
+                    Finally
+                        Build.Dispose()
+                        Adapter.Dispose()
+                    End Try
                 Else
                     Sql3ErrorMsg = "SQLite Query can not be an Empty String."
                     Sql3ErrorCode = -30
