@@ -157,6 +157,9 @@ Public Class Form1
                 ' Each double quote in the table name is doubled so the name stays one quoted
                 ' identifier; a table named a"b is queried as "a""b".
                 tTable = Sql3GetDataTable(FileName, "Select * from """ & TableName.Replace("""", """""") & """")
+                ' A failed query (a locked or damaged file, a table dropped since the list was read)
+                ' is reported, and leaves an empty grid with no record count.
+                If Sql3ErrorCode <> 0 Then MsgBox(Sql3ErrorMsg)
                 ' Unbinding and clearing the columns first makes the grid build the new table's
                 ' own columns; rebinding alone keeps the previous table's columns.
                 GridOne.DataSource = Nothing
@@ -175,7 +178,7 @@ Public Class Form1
                 Next
                 GridOne.AutoResizeColumns()
                 RecordCount.Text = "Record Count: " & tTable.Rows.Count.ToString
-                RecordCount.Visible = True
+                RecordCount.Visible = (Sql3ErrorCode = 0)
             End If
         End If
         GridOne.ScrollBars = ScrollBars.Both

@@ -30,4 +30,30 @@ Public Class TableTests
             Assert.Equal("Record Count: 1", Form.RecordCount.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ATableThatCannotBeReadIsReported()
+        Using Form As SQLiteExample.Form1 = OpenForm(DB)
+            Using Connection As New Data.SQLite.SQLiteConnection("data source=" & DB)
+                Connection.Open()
+                Using Command As New Data.SQLite.SQLiteCommand("drop table x", Connection)
+                    Command.ExecuteNonQuery()
+                End Using
+            End Using
+            ' The message box is modal; a timer counts and closes it.
+            Dim Boxes As Integer = 0
+            Using Closer As New Timer With {.Interval = 300}
+                AddHandler Closer.Tick, Sub()
+                                            For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(Open) Open IsNot Form).ToArray()
+                                                Boxes += 1
+                                                Box.Close()
+                                            Next
+                                        End Sub
+                Closer.Start()
+                Form.ComboBox1.SelectedItem = "x"
+            End Using
+            Assert.Equal(1, Boxes)
+            Assert.False(Form.RecordCount.Visible)
+        End Using
+    End Sub
 End Class
