@@ -34,12 +34,7 @@ Public Class TableTests
     <Fact>
     Public Sub ATableThatCannotBeReadIsReported()
         Using Form As SQLiteExample.Form1 = OpenForm(DB)
-            Using Connection As New Data.SQLite.SQLiteConnection("data source=" & DB)
-                Connection.Open()
-                Using Command As New Data.SQLite.SQLiteCommand("drop table x", Connection)
-                    Command.ExecuteNonQuery()
-                End Using
-            End Using
+            Execute(DB, "drop table x")
             ' The message box is modal; a timer counts and closes it.
             Dim Boxes As Integer = 0
             Using Closer As New Timer With {.Interval = 300}

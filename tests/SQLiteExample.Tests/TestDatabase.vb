@@ -10,6 +10,11 @@ Imports System.Reflection
 Module TestDatabase
     Function MakeDatabase(ParamArray Statements() As String) As String
         Dim FileName As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".db")
+        Execute(FileName, Statements)
+        Return FileName
+    End Function
+
+    Sub Execute(FileName As String, ParamArray Statements() As String)
         Using Connection As New SQLiteConnection("data source=" & FileName)
             Connection.Open()
             For Each Statement As String In Statements
@@ -18,8 +23,7 @@ Module TestDatabase
                 End Using
             Next
         End Using
-        Return FileName
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Calls one of Form1's private members, as its own handlers do.
