@@ -21,8 +21,7 @@ Public Class Form1
                     ' The result is a connection string such as "data source=C:\x.db".
                     DB = "data source=" & DB
                     Dim Adapter As New SQLiteDataAdapter(Sql, DB)
-                    Dim Build As New SQLiteCommandBuilder
-                    Build = New SQLiteCommandBuilder(Adapter)
+                    Dim Build As New SQLiteCommandBuilder(Adapter)
                     ' Finally disposes the adapter and the builder also when Fill throws.
                     Try
                         ' The invariant culture keeps sorting and comparing in the table the same on
