@@ -125,8 +125,7 @@ Public Class Form1
         ' and the names come back sorted.
         Dim sql As String = "Select Distinct Name from (SELECT * FROM sqlite_master UNION ALL SELECT * FROM sqlite_temp_master)where type = 'table' and Name=tbl_Name order by Name;"
         'sqlite_master is a table in a SQLite data file that contains additional information about the data file
-        Dim tTable As New DataTable
-        tTable = Sql3GetDataTable(Filename, sql)
+        Dim tTable As DataTable = Sql3GetDataTable(Filename, sql)
         If Sql3ErrorCode <> 0 Then
             MsgBox(Sql3ErrorMsg)
             Exit Sub
@@ -152,10 +151,9 @@ Public Class Form1
     Private Sub FillGridOne(ByVal FileName As String, ByVal TableName As String)
         If Dir(FileName) <> "" Then
             If TableName <> "" Then
-                Dim tTable As New DataTable
                 ' Each double quote in the table name is doubled so the name stays one quoted
                 ' identifier; a table named a"b is queried as "a""b".
-                tTable = Sql3GetDataTable(FileName, "Select * from """ & TableName.Replace("""", """""") & """")
+                Dim tTable As DataTable = Sql3GetDataTable(FileName, "Select * from """ & TableName.Replace("""", """""") & """")
                 ' A failed query (a locked or damaged file, a table dropped since the list was read)
                 ' is reported, and leaves an empty grid with no record count.
                 If Sql3ErrorCode <> 0 Then MsgBox(Sql3ErrorMsg)
