@@ -68,10 +68,7 @@ Public Class Form1
         Me.Text = "SQLite Example with RUNTIME Parameters Example (Visual Studio 2013, Visual Basic)"
         PictureBox1.Visible = False
         CellProprties.Visible = False
-        Dim loc As Point
-        loc.X = 0
-        loc.Y = 0
-        PictureBox2.Location = loc
+        PictureBox2.Location = New Point(0, 0)
     End Sub
 
     Private Sub Form1_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
