@@ -76,7 +76,6 @@ Public Class Form1
         GridOne.Width = Me.Width - 24
         GridOne.Height = Me.Height - (GridOne.Top + 40)
         Dim Loc As Point = CellProprties.Location
-        CellProprties.Location = Loc
         CellProprties.Height = GridOne.Height
         CellProprties.Width = GridOne.Width / 2
         ' The picture box starts at the grid's midpoint. For a grid 680 wide at X 3, the
