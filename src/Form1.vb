@@ -197,7 +197,7 @@ Public Class Form1
                 FindConent = FindConent & "To String: " & cell.ToString & NewLine
                 FindConent = FindConent & "Value: " & Convert.ToString(cell.Value) & NewLine    'gets or sets the data inside the cell
                 FindConent = FindConent & "Value Type: " & cell.ValueType.ToString & NewLine  'System.type of the cell
-                Dim FormatType As String = cell.FormattedValue.GetType.Name.ToString
+                Dim FormatType As String = cell.FormattedValue.GetType.Name
                 FindConent = FindConent & "Formatted Type: " & FormatType & NewLine
                 FindConent = FindConent & "Frozen: " & cell.Frozen.ToString & NewLine
                 FindConent = FindConent & "Edit Mode: " & cell.IsInEditMode.ToString & NewLine
