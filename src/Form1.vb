@@ -1,4 +1,3 @@
-Imports System.Drawing.Point
 Imports System.Data.SQLite
 Imports System.IO
 
