@@ -246,9 +246,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This returns the first two characters of DB, or fewer when it is shorter.
+    ''' This returns the first Length characters of DB, or fewer when it is shorter.
     ''' </summary>
-    Private Function LeftStr(ByVal DB As String, ByVal p2 As Integer) As String
-        Return Mid(DB, 1, 2)
+    Private Function LeftStr(ByVal DB As String, ByVal Length As Integer) As String
+        Return Mid(DB, 1, Length)
     End Function
 End Class
